@@ -1,0 +1,42 @@
+Public Class Service1
+    Protected Overrides Sub OnStart(ByVal args() As String)
+        Dim tNew As String = ""
+        Try
+            Dim biao As BioBridgeSDKLib.BioBridgeSDK = New BioBridgeSDKLib.BioBridgeSDKClass
+            ' Only a 0 result from both the connect and the firmware read leads to the
+            ' "Connected." entry; other results write nothing.
+            If biao.Connect_TCPIP("", 1, "172.23.1.110", 4370, 0) = 0 Then
+
+                If biao.GetFirmwareVersion(tNew) = 0 Then
+                    Cincai("Connected.")
+                End If
+            End If
+            ' Runs whether or not the connect worked, but an exception skips it.
+            biao.Disconnect()
+        Catch ex As Exception
+            Cincai(ex.ToString)
+        End Try
+    End Sub
+
+    Protected Overrides Sub OnStop()
+    End Sub
+
+    ''' <summary>
+    ''' Each call writes two entries: the given text, then a fixed warning.
+    ''' </summary>
+    Protected Sub Cincai(ByVal heh As String)
+        Dim appNameString As String = "BioBridgeSDK"
+        Dim logNameString As String = "Application"
+        Dim eventSourceString As String = "Connection Event"
+        Dim machineNameString As String = "."
+        Dim logSourceData As New System.Diagnostics.EventSourceCreationData(appNameString, logNameString)
+        ' The source must exist before the writes below and is created only once per machine.
+        If Not System.Diagnostics.EventLog.SourceExists(appNameString, machineNameString) Then
+            System.Diagnostics.EventLog.CreateEventSource(logSourceData)
+        End If
+        Dim logger As New System.Diagnostics.EventLog(logNameString, machineNameString, appNameString)
+        logger.WriteEntry(heh)
+        logger.WriteEntry(eventSourceString, _
+                                              EventLogEntryType.Warning, 234, CType(3, Short))
+    End Sub
+End Class
