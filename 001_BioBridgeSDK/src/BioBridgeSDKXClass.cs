@@ -172,5 +172,42 @@ namespace BioBridgeSDK
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		[DispId(237)]
 		public virtual extern bool ClearErrorCard([In] int DevNo);
+		
+		
+		/// <summary>
+		/// Returns the device's firmware version by replacing the string passed in Version.
+		/// </summary>
+		[DispId(238)]
+		[MethodImpl(MethodImplOptions.InternalCall)]
+		public virtual extern int GetFirmwareVersion([In] int DevNo, [In][Out][MarshalAs(UnmanagedType.BStr)] ref string Version);
+		
+		
+		public virtual extern event IBioBridgeSDKXEvents_OnActivateEventHandler OnActivate;
+		
+		public virtual extern event IBioBridgeSDKXEvents_OnClickEventHandler OnClick;
+		
+		public virtual extern event IBioBridgeSDKXEvents_OnCreateEventHandler OnCreate;
+		
+		public virtual extern event IBioBridgeSDKXEvents_OnDblClickEventHandler OnDblClick;
+		
+		public virtual extern event IBioBridgeSDKXEvents_OnDestroyEventHandler OnDestroy;
+		
+		public virtual extern event IBioBridgeSDKXEvents_OnDeactivateEventHandler OnDeactivate;
+		
+		public virtual extern event IBioBridgeSDKXEvents_OnKeyPressEventHandler OnKeyPress;
+		
+		public virtual extern event IBioBridgeSDKXEvents_OnPaintEventHandler OnPaint;
+		
+		public virtual extern event IBioBridgeSDKXEvents_OnConnectedEventHandler OnConnected;
+		
+		public virtual extern event IBioBridgeSDKXEvents_OnAttTransactionEventHandler OnAttTransaction;
+		
+		public virtual extern event IBioBridgeSDKXEvents_OnDisConnectedEventHandler OnDisConnected;
+		
+		public virtual extern event IBioBridgeSDKXEvents_OnDoorEventHandler OnDoor;
+		
+		public virtual extern event IBioBridgeSDKXEvents_OnFingerEventHandler OnFinger;
+		
+		public virtual extern event IBioBridgeSDKXEvents_OnAlarmEventHandler OnAlarm;
 	}
 }

@@ -143,5 +143,9 @@ namespace BioBridgeSDK
 		[DispId(237)]
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		bool ClearErrorCard([In] int DevNo);
+		
+		[DispId(238)]
+		[MethodImpl(MethodImplOptions.InternalCall)]
+		int GetFirmwareVersion([In] int DevNo, [Out][In][MarshalAs(UnmanagedType.BStr)] ref string Version);
 	}
 }

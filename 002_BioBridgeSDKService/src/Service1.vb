@@ -2,12 +2,12 @@ Public Class Service1
     Protected Overrides Sub OnStart(ByVal args() As String)
         Dim tNew As String = ""
         Try
-            Dim biao As BioBridgeSDKLib.BioBridgeSDK = New BioBridgeSDKLib.BioBridgeSDKClass
+            Dim biao As BioBridgeSDK.BioBridgeSDKX = New BioBridgeSDK.BioBridgeSDKXClass
             ' Only a 0 result from both the connect and the firmware read leads to the
             ' "Connected." entry; other results write nothing.
-            If biao.Connect_TCPIP("", 1, "172.23.1.110", 4370, 0) = 0 Then
+            If biao.Connect_TCPIP("", 1, System.Configuration.ConfigurationManager.AppSettings("TerminalIP"), 4370, 0) = 0 Then
 
-                If biao.GetFirmwareVersion(tNew) = 0 Then
+                If biao.GetFirmwareVersion(1, tNew) = 0 Then
                     Cincai("Connected.")
                 End If
             End If
