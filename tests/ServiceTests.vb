@@ -16,9 +16,8 @@ Public Class ServiceTests
         Environment.SetEnvironmentVariable("MONO_EVENTLOG_TYPE", "local:" & logDir)
         Call New StartedService().Start()
         If Not EventLog.SourceExists("BioBridgeSDK") Then Return New EventLogEntry() {}
-        Dim entries(-1) As EventLogEntry
         Dim log As New EventLog("Application", ".", "BioBridgeSDK")
-        ReDim entries(log.Entries.Count - 1)
+        Dim entries(log.Entries.Count - 1) As EventLogEntry
         log.Entries.CopyTo(entries, 0)
         Return entries
     End Function
