@@ -2,8 +2,9 @@
  * Stand-in for the terminal's ActiveX control, built as libole32.so: Mono creates a [ComImport]
  * class through CoCreateInstance in "ole32.dll". For the control's CLSID it makes an object with
  * IUnknown, the four IDispatch slots and the vtable of IBioBridgeSDKX in declared order. Only the
- * members the service calls do work; every other slot answers E_NOTIMPL. It talks to the terminal
- * stand-in (terminal.py) in plain lines: it sends "VERSION" and reads the version back.
+ * members the service and the tests call do work; every other slot answers E_NOTIMPL. It talks to the
+ * terminal stand-in (terminal.py) in plain lines: it sends "VERSION" or "OPTION name" and reads the
+ * answer back.
  */
 #include <arpa/inet.h>
 #include <stdint.h>
@@ -84,26 +85,43 @@ static int32_t DisConnect(Control *self, int32_t *result)
 	return S_OK;
 }
 
-/* GetFirmwareVersion(DevNo, ref Version): asks the terminal and hands its answer back as a BSTR. */
-static int32_t GetFirmwareVersion(Control *self, int32_t devNo, BSTR *version, int32_t *result)
+/* Sends one request line to the terminal and hands its answer line back as a BSTR: 0 when it came, 1 when not. */
+static int32_t Ask(Control *self, const char *request, int length, BSTR *answer)
 {
 	char line[256];
 	int n = 0;
-	*result = 1;
-	if (self->sock < 0 || write(self->sock, "VERSION\n", 8) != 8)
-		return S_OK;
+	if (self->sock < 0 || write(self->sock, request, length) != length)
+		return 1;
 	while (n < (int)sizeof line - 1 && read(self->sock, line + n, 1) == 1 && line[n] != '\n')
 		n++;
 	if (n == 0 || line[n] != '\n')
-		return S_OK;
+		return 1;
 	uint32_t *bstr = malloc(4 + 2 * (n + 1));
 	bstr[0] = 2 * n;
 	BSTR chars = (BSTR)(bstr + 1);
 	for (int i = 0; i < n; i++)
 		chars[i] = (unsigned char)line[i];
 	chars[n] = 0;
-	*version = chars;
-	*result = 0;
+	*answer = chars;
+	return 0;
+}
+
+/* GetSysOptions(DevNo, Options, ref Value): asks the terminal for the option; true once its value is in Value. */
+static int32_t GetSysOptions(Control *self, int32_t devNo, BSTR options, BSTR *value, int32_t *result)
+{
+	char request[256] = "OPTION ";
+	int n = 7;
+	for (int i = 0; options && options[i] && n < 254; i++)
+		request[n++] = (char)options[i];
+	request[n++] = '\n';
+	*result = Ask(self, request, n, value) ? 0 : -1;
+	return S_OK;
+}
+
+/* GetFirmwareVersion(DevNo, ref Version): asks the terminal and hands its answer back as a BSTR. */
+static int32_t GetFirmwareVersion(Control *self, int32_t devNo, BSTR *version, int32_t *result)
+{
+	*result = Ask(self, "VERSION\n", 8, version);
 	return S_OK;
 }
 
@@ -122,6 +140,7 @@ int32_t CoCreateInstance(const void *clsid, void *outer, uint32_t context, const
 	vtable[1] = (void *)AddRef;
 	vtable[2] = (void *)Release;
 	vtable[7 + 3] = (void *)Connect_TCPIP;
+	vtable[7 + 4] = (void *)GetSysOptions;
 	vtable[7 + 5] = (void *)DisConnect;
 	vtable[7 + 24] = (void *)GetFirmwareVersion;
 	Control *self = calloc(1, sizeof *self);

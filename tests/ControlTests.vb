@@ -65,6 +65,22 @@ Public Class ControlTests
     End Sub
 
     <Test()>
+    Public Sub GetSysOptionsHandsTheTerminalsValueBackInValue()
+        Dim terminal As Process = ServiceTests.StartTerminal("""Ver 6.60"" 4370 ~Platform=ZEM510")
+        Try
+            Dim control As BioBridgeSDKX = New BioBridgeSDKXClass()
+            Assert.AreEqual(0, control.Connect_TCPIP("", 1, "127.0.0.1", 4370, 0))
+            Dim value As String = ""
+            Assert.IsTrue(control.GetSysOptions(1, "~Platform", value))
+            Assert.AreEqual("ZEM510", value)
+            control.DisConnect()
+        Finally
+            terminal.Kill()
+            terminal.WaitForExit()
+        End Try
+    End Sub
+
+    <Test()>
     Public Sub NewBioBirdgeHoldsItsActiveXControl()
         Using userControl As New BioBridgeSDKService.BioBirdge()
             Dim hosted = userControl.Controls.OfType(Of BioBridgeSDKService.AxBioBridgeSDKLib.AxBioBridgeSDK)().Single()

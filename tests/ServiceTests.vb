@@ -31,12 +31,20 @@ Public Class ServiceTests
         Assert.AreEqual(New BioBridgeSDKService.Service1().ServiceName, service.ServiceName)
     End Sub
 
+    ''' <summary>
+    ''' Starts the terminal stand-in with the given arguments and waits until it listens.
+    ''' </summary>
+    Friend Shared Function StartTerminal(arguments As String) As Process
+        Dim terminalScript As String = Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "..", "stubs", "terminal.py")
+        Dim terminal As Process = Process.Start("python3", """" & terminalScript & """ " & arguments)
+        Threading.Thread.Sleep(1000)
+        Return terminal
+    End Function
+
     <Test()>
     Public Sub StartWritesConnectedAndTheWarningWhenTheTerminalAnswers()
-        Dim terminalScript As String = Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "..", "stubs", "terminal.py")
-        Dim terminal As Process = Process.Start("python3", """" & terminalScript & """ ""Ver 6.60""")
+        Dim terminal As Process = StartTerminal("""Ver 6.60""")
         Try
-            Threading.Thread.Sleep(1000)
             Dim entries = StartService()
             Assert.AreEqual(2, entries.Length)
             Assert.AreEqual("Connected.", entries(0).Message)

@@ -58,7 +58,7 @@ namespace BioBridgeSDK
 		/// </summary>
 		[DispId(218)]
 		[MethodImpl(MethodImplOptions.InternalCall)]
-		public virtual extern bool GetSysOptions([In] int DevNo, [In][MarshalAs(UnmanagedType.BStr)] string Options, [In][MarshalAs(UnmanagedType.BStr)] ref string Value);
+		public virtual extern bool GetSysOptions([In] int DevNo, [In][MarshalAs(UnmanagedType.BStr)] string Options, [In][Out][MarshalAs(UnmanagedType.BStr)] ref string Value);
 		
 		
 		[DispId(219)]

@@ -50,7 +50,7 @@ namespace BioBridgeSDK
 		
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		[DispId(218)]
-		bool GetSysOptions([In] int DevNo, [In][MarshalAs(UnmanagedType.BStr)] string Options, [In][MarshalAs(UnmanagedType.BStr)] ref string Value);
+		bool GetSysOptions([In] int DevNo, [In][MarshalAs(UnmanagedType.BStr)] string Options, [In][Out][MarshalAs(UnmanagedType.BStr)] ref string Value);
 		
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		[DispId(219)]

@@ -34,9 +34,10 @@ Public Class Service1
         If Not System.Diagnostics.EventLog.SourceExists(appNameString, machineNameString) Then
             System.Diagnostics.EventLog.CreateEventSource(logSourceData)
         End If
-        Dim logger As New System.Diagnostics.EventLog(logNameString, machineNameString, appNameString)
-        logger.WriteEntry(heh)
-        logger.WriteEntry(eventSourceString, _
-                                              EventLogEntryType.Warning, 234, CType(3, Short))
+        Using logger As New System.Diagnostics.EventLog(logNameString, machineNameString, appNameString)
+            logger.WriteEntry(heh)
+            logger.WriteEntry(eventSourceString, _
+                                                  EventLogEntryType.Warning, 234, CType(3, Short))
+        End Using
     End Sub
 End Class
